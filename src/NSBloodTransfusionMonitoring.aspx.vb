@@ -677,7 +677,7 @@ Partial Class NS_NSBloodTransfusionMonitoring
             NsTransfussionMonitoringDto.SLNO = paramData("BMNSLNO")
             NsTransfussionMonitoringDto.CONTRANTAKEN = ConsentTranstaken
             NsTransfussionMonitoringDto.BLDCOMPONENT = paramData("BloodComponent")
-            NsTransfussionMonitoringDto.FOLLOWINSTRUCT = paramData("Spcialinstrn").ToString.Replace("'", "''")
+            NsTransfussionMonitoringDto.FOLLOWINSTRUCT = paramData("Spcialinstrn").ToString
 
             NsTransfussionMonitoringDto.CHILLS = chills
             NsTransfussionMonitoringDto.FEVER = fever

@@ -6,6 +6,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
     Public Class ns_nsbloodtransfusionmonitoring_aspx
         Inherits Global.NS_NSBloodTransfusionMonitoring
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
@@ -328,7 +329,7 @@ Namespace ASP
             Dim attributes As IAttributeAccessor = ctrl
             attributes.SetAttribute("type", "text")
             ctrl.ID = "txtBloodGroup"
-            attributes.SetAttribute("style", "width: 17%; box-sizing: border-box; margin-left: 53px; margin-top: 6px; box-sizing: border-box")
+            attributes.SetAttribute("style", "width: 17%; box-sizing: border-box; margin-left: 53px; margin-top: 6px")
             Return ctrl
         End Function
 

@@ -1,0 +1,42 @@
+#!/bin/bash
+# Installs what is missing, starts PostgreSQL (laying the schema and sample data on a new database), builds, and serves
+# the page on http://127.0.0.1:8080 through Mono's FastCGI server behind nginx.
+# "./start.sh test" lays the database afresh and then runs the tests against the running site.
+set -e
+cd "$(dirname "$0")"
+root=$(pwd)
+missing=""
+for package in mono-complete mono-fastcgi-server4 nginx-light postgresql; do
+    dpkg -s $package > /dev/null 2>&1 || missing="$missing $package"
+done
+if [ -n "$missing" ]; then
+    apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $missing > /dev/null
+fi
+
+service postgresql start > /dev/null
+su postgres -c "psql -tAc \"SELECT 1 FROM pg_roles WHERE rolname = 'cas'\"" | grep -q 1 ||
+    su postgres -c "psql -qc \"CREATE ROLE cas LOGIN PASSWORD 'cas'\""
+if ! su postgres -c "psql -tAc \"SELECT 1 FROM pg_database WHERE datname = 'cas'\"" | grep -q 1 || [ "$1" = test ]; then
+    su postgres -c "psql -qc 'DROP DATABASE IF EXISTS cas' -c 'CREATE DATABASE cas OWNER cas'"
+    PGPASSWORD=cas psql -h 127.0.0.1 -U cas -d cas -q -v ON_ERROR_STOP=1 -f db/schema.sql -f stubs/sample-data.sql
+fi
+
+dotnet build src/App.vbproj -nologo -v:q
+
+mkdir -p .run
+for server in mono nginx; do
+    [ -f .run/$server.pid ] && kill "$(cat .run/$server.pid)" 2> /dev/null || true
+done
+sleep 1
+nohup fastcgi-mono-server4 /applications=/:"$root/site/" /socket=tcp:127.0.0.1:9000 > .run/mono.log 2>&1 &
+echo $! > .run/mono.pid
+nginx -p "$root/" -c host/nginx.conf
+for attempt in $(seq 60); do
+    curl -s -o /dev/null http://127.0.0.1:8080/SignIn.aspx && break
+    sleep 1
+done
+echo "Sign in at: http://127.0.0.1:8080/SignIn.aspx?ReturnUrl=$(printf %s '/NS/NSBloodTransfusionMonitoring.aspx?Pt_No=PT0001&IpNo=IP2026001&DoCode=D01&AdmitDate=10/12/2026&Cmodule=NS' | sed 's|/|%2F|g; s|?|%3F|; s|&|%26|g; s|=|%3D|g')"
+
+if [ "$1" = test ]; then
+    dotnet test tests/Tests.vbproj -nologo
+fi

@@ -32,7 +32,7 @@ nohup fastcgi-mono-server4 /applications=/:"$root/site/" /socket=tcp:127.0.0.1:9
 echo $! > .run/mono.pid
 nginx -p "$root/" -c host/nginx.conf
 for attempt in $(seq 60); do
-    curl -s -o /dev/null http://127.0.0.1:8080/SignIn.aspx && break
+    curl -sf -o /dev/null http://127.0.0.1:8080/SignIn.aspx && break
     sleep 1
 done
 echo "Sign in at: http://127.0.0.1:8080/SignIn.aspx?ReturnUrl=$(printf %s '/NS/NSBloodTransfusionMonitoring.aspx?Pt_No=PT0001&IpNo=IP2026001&DoCode=D01&AdmitDate=10/12/2026&Cmodule=NS' | sed 's|/|%2F|g; s|?|%3F|; s|&|%26|g; s|=|%3D|g')"

@@ -759,6 +759,20 @@ Partial Class NS_NSBloodTransfusionMonitoring
         End Try
 
     End Function
+    <System.Web.Services.WebMethod()> _
+    Public Shared Function LoadBloodComponents(prefixText As String) As List(Of Dictionary(Of String, String))
+        Dim components As New List(Of Dictionary(Of String, String))
+        Try
+            Dim NsTransfussionMonitoringBll As New NSBloodTransfusionMonitoringBLL
+            For Each row As DataRow In NsTransfussionMonitoringBll.LoadBloodComponents(prefixText).Rows
+                components.Add(New Dictionary(Of String, String) From {{"Code", row("BC_CODE").ToString}, {"Name", row("BCC_COMPONENTNAME").ToString}})
+            Next
+        Catch ex As Exception
+            Dim objgen As New GenFunction
+            objgen.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message, ex, "", "")
+        End Try
+        Return components
+    End Function
     Protected Sub btnclear_Click(sender As Object, e As EventArgs) Handles btnclear.Click
         ClearControls()
     End Sub

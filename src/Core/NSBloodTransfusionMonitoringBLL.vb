@@ -37,6 +37,20 @@ Namespace Cylaza.Sysatro.CAS.Core
                             PtNo, IpNo, SlNo, BagNo)
         End Function
 
+        ''' <summary>The admission's records, newest first: serial, bag, component and the date of entry.</summary>
+        Public Function SearchBloodTransfusion(ByVal PtNo As String, ByVal IpNo As String) As DataTable
+            Return GetTable("SELECT h.bmn_slno AS ""BMN_SLNO"", h.bmc_bagno AS ""BMC_BAGNO"", c.bcc_componentname AS ""BCC_COMPONENTNAME"", " &
+                            "to_char(h.bmd_entrydate, 'DD/MM/YYYY HH24:MI') AS ""BMD_ENTRYDATE"" FROM bloodtransfusionmonitoring h " &
+                            "LEFT JOIN bloodcomponent c ON c.bc_code = h.bmc_bccode WHERE h.bmc_ptno = @p0 AND h.bmc_ipno = @p1 " &
+                            "ORDER BY h.bmn_slno DESC", PtNo, IpNo)
+        End Function
+
+        ''' <summary>The blood components whose name holds the text: code and name.</summary>
+        Public Function LoadBloodComponents(ByVal Text As String) As DataTable
+            Return GetTable("SELECT bc_code AS ""BC_CODE"", bcc_componentname AS ""BCC_COMPONENTNAME"" FROM bloodcomponent " &
+                            "WHERE bcc_componentname ILIKE '%' || @p0 || '%' ORDER BY bcc_componentname", Text)
+        End Function
+
         ''' <summary>Mode S stores a new record under the next serial, E replaces record SLNO, D removes it.
         ''' The header comes from the list's first item; the list holds the observations in order.</summary>
         Public Function SaveBloodTransfusion(ByVal dto As NSBloodTransfusionMonitoringDto, ByVal list As List(Of NSBloodTransfusionMonitoringDto), ByVal Mode As String) As Boolean

@@ -21,7 +21,11 @@ if ! su postgres -c "psql -tAc \"SELECT 1 FROM pg_database WHERE datname = 'cas'
     PGPASSWORD=cas psql -h 127.0.0.1 -U cas -d cas -q -v ON_ERROR_STOP=1 -f db/schema.sql -f stubs/sample-data.sql
 fi
 
-dotnet build src/App.vbproj -nologo -v:q
+if [ "$1" = test ]; then
+    dotnet build tests/Tests.vbproj -nologo -v:q -clp:ErrorsOnly
+else
+    dotnet build src/App.vbproj -nologo -v:q -clp:ErrorsOnly
+fi
 
 mkdir -p .run
 for server in mono nginx; do
@@ -38,5 +42,5 @@ done
 echo "Sign in at: http://127.0.0.1:8080/SignIn.aspx?ReturnUrl=$(printf %s '/NS/NSBloodTransfusionMonitoring.aspx?Pt_No=PT0001&IpNo=IP2026001&DoCode=D01&AdmitDate=10/12/2026&Cmodule=NS' | sed 's|/|%2F|g; s|?|%3F|; s|&|%26|g; s|=|%3D|g')"
 
 if [ "$1" = test ]; then
-    dotnet test tests/Tests.vbproj -nologo
+    dotnet test tests/Tests.vbproj -nologo --no-build
 fi

@@ -1,3 +1,5 @@
+Imports System.Configuration
+Imports System.IO
 Imports System.Net
 Imports System.Net.Http
 Imports System.Text
@@ -26,6 +28,15 @@ Public Class PageTests
             Assert.Contains(text, html)
         Next
         Assert.DoesNotContain("divLbl_PatientName", SignedInClient().GetStringAsync(PageUrl("PT0001", "IP2026001", "&EntryFrom=CA")).Result)
+    End Sub
+
+    <Fact>
+    Public Sub AnExceptionWhileLoadingIsWrittenToTheLogFile()
+        Dim marker As String = Guid.NewGuid().ToString("N")
+        Dim response As HttpResponseMessage = SignedInClient().GetAsync(SiteUrl & "NS/NSBloodTransfusionMonitoring.aspx?DoCode=D01&Cmodule=" & marker).Result
+        Assert.Equal(HttpStatusCode.OK, response.StatusCode)
+        Assert.Contains("Method : LoadInPatientInfo , Exception: Object reference not set to an instance of an object Exception Path : " &
+                        "/NS/NSBloodTransfusionMonitoring.aspx?DoCode=D01&Cmodule=" & marker, File.ReadAllText(ConfigurationManager.AppSettings("SiteLogFile")))
     End Sub
 
     <Fact>

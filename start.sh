@@ -39,7 +39,7 @@ for attempt in $(seq 60); do
     curl -sf -o /dev/null http://127.0.0.1:8080/SignIn.aspx && break
     sleep 1
 done
-echo "Sign in at: http://127.0.0.1:8080/SignIn.aspx?ReturnUrl=$(printf %s '/NS/NSBloodTransfusionMonitoring.aspx?Pt_No=PT0001&IpNo=IP2026001&DoCode=D01&AdmitDate=10/12/2026&Cmodule=NS' | sed 's|/|%2F|g; s|?|%3F|; s|&|%26|g; s|=|%3D|g')"
+echo "Sign in at: http://127.0.0.1:8080/SignIn.aspx?ReturnUrl=%2FNS%2FNSBloodTransfusionMonitoring.aspx%3FPt_No%3DPT0001%26IpNo%3DIP2026001%26DoCode%3DD01%26AdmitDate%3D10%2F12%2F2026%26Cmodule%3DNS"
 
 if [ "$1" = test ]; then
     dotnet test tests/Tests.vbproj -nologo --no-build

@@ -17,7 +17,7 @@ service postgresql start > /dev/null
 su postgres -c "psql -tAc \"SELECT 1 FROM pg_roles WHERE rolname = 'cas'\"" | grep -q 1 ||
     su postgres -c "psql -qc \"CREATE ROLE cas LOGIN PASSWORD 'cas'\""
 if ! su postgres -c "psql -tAc \"SELECT 1 FROM pg_database WHERE datname = 'cas'\"" | grep -q 1 || [ "$1" = test ]; then
-    su postgres -c "psql -qc 'DROP DATABASE IF EXISTS cas' -c 'CREATE DATABASE cas OWNER cas'"
+    su postgres -c "psql -qc 'DROP DATABASE IF EXISTS cas WITH (FORCE)' -c 'CREATE DATABASE cas OWNER cas'"
     PGPASSWORD=cas psql -h 127.0.0.1 -U cas -d cas -q -v ON_ERROR_STOP=1 -f db/schema.sql -f stubs/sample-data.sql
 fi
 

@@ -754,9 +754,11 @@ Partial Class NS_NSBloodTransfusionMonitoring
                 End If
             End If
         Catch ex As Exception
+            ImpcObj.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message, ex, "", "")
             Return False
 
         End Try
+        Return False
 
     End Function
     <System.Web.Services.WebMethod()> _

@@ -3,7 +3,7 @@
 DROP TABLE IF EXISTS bloodtransfusionobservation, bloodtransfusionmonitoring, bloodbagstock, bloodcomponent, bloodgroup,
     vitals, ipadmission, bed, room, doctor, patient, hospital;
 
-CREATE TABLE hospital (hoc_code text PRIMARY KEY, hoc_name text NOT NULL, hon_lastprocreqno numeric NOT NULL DEFAULT 0);
+CREATE TABLE hospital (hoc_code text PRIMARY KEY, hon_lastprocreqno numeric NOT NULL DEFAULT 0);
 CREATE TABLE patient (ptc_ptno text PRIMARY KEY, ptc_ptname text NOT NULL, ptc_sex text NOT NULL, ptd_dob date NOT NULL);
 CREATE TABLE doctor (doc_code text PRIMARY KEY, doc_name text NOT NULL);
 CREATE TABLE room (rmc_code text PRIMARY KEY, rmc_desc text NOT NULL);
@@ -16,7 +16,7 @@ CREATE TABLE vitals (vsc_ipno text NOT NULL REFERENCES ipadmission, vsd_date tim
 CREATE TABLE bloodgroup (bg_code text PRIMARY KEY, bgc_name text NOT NULL);
 CREATE TABLE bloodcomponent (bc_code text PRIMARY KEY, bcc_componentname text NOT NULL);
 CREATE TABLE bloodbagstock (bcsh_bagno text PRIMARY KEY, bcsh_bgcode text REFERENCES bloodgroup,
-    bcsh_bccode text REFERENCES bloodcomponent, bcsh_processdate date, bcsh_expirydate date);
+    bcsh_processdate date, bcsh_expirydate date);
 CREATE TABLE bloodtransfusionmonitoring (bmn_slno numeric PRIMARY KEY, bmc_ptno text NOT NULL, bmc_ipno text NOT NULL,
     bmc_docode text, bmc_bagno text NOT NULL, bmc_bagbgcode text, bmc_bloodgroup text, bmc_bgcode text,
     bmd_bagdateofcollection date, bmd_bagdateofexpiry date, bmc_contrantaken text NOT NULL DEFAULT '2', bmc_bccode text,

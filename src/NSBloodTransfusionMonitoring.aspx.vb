@@ -23,7 +23,7 @@ Partial Class NS_NSBloodTransfusionMonitoring
 
         Dim PatientId As String = Request("Pt_No")
         Dim PatientIpNo As String = Request("IpNo")
-        Dim VitalsDate As String = Request("AdmitDate")
+        Dim AdmitDate As String = Request("AdmitDate")
         Dim DoctorCodeu As String = Request("DoCode")
         Try
             If PatientId.Length > 0 Then
@@ -31,7 +31,7 @@ Partial Class NS_NSBloodTransfusionMonitoring
                 If dtPatientInfo.Rows.Count > 0 Then
                     divLbl_pId.InnerText = PatientId
                     Dim PatientName As String = StrConv(dtPatientInfo.Rows(0).Item("PTC_PTNAME"), VbStrConv.ProperCase)
-                    divLbl_AdmitDate.InnerText = VitalsDate
+                    divLbl_AdmitDate.InnerText = AdmitDate
                     Select Case dtPatientInfo.Rows(0).Item("PTC_SEX")
                         Case "M"
                             Gender = "Male"
@@ -110,7 +110,7 @@ Partial Class NS_NSBloodTransfusionMonitoring
     End Sub
     Private Sub LoadVitals()
         Try
-            Dim QuestionnaireBLL As New NSBloodTransfusionMonitoringBLL
+            Dim NSBloodTransfusionMonitoringBLL As New NSBloodTransfusionMonitoringBLL
             Dim DischargeTransNotesBll As New DischargeTransNotesBll
             Dim NurseStationBLL As New NurseStationBLL
             Dim dt As New DataTable
@@ -141,7 +141,7 @@ Partial Class NS_NSBloodTransfusionMonitoring
     Private Sub LoadBloodTransfusionDetails()
         Try
 
-            Dim QuestionnaireBLL As New NSBloodTransfusionMonitoringBLL
+            Dim NSBloodTransfusionMonitoringBLL As New NSBloodTransfusionMonitoringBLL
             Dim DischargeTransNotesBll As New DischargeTransNotesBll
             Dim NurseStationBLL As New NurseStationBLL
             Dim dt As New DataTable
@@ -151,7 +151,7 @@ Partial Class NS_NSBloodTransfusionMonitoring
             Else
                 BMNSlno = ""
             End If
-            dt = QuestionnaireBLL.LoadBloodTransfusionDetails(Request("Pt_No"), Request("IpNo"), BMNSlno, hidBagBumber.Value.Trim)
+            dt = NSBloodTransfusionMonitoringBLL.LoadBloodTransfusionDetails(Request("Pt_No"), Request("IpNo"), BMNSlno, hidBagBumber.Value.Trim)
             If dt.Rows.Count > 0 Then
                 If Not IsDBNull(dt.Rows(0).Item("BMN_SLNO").ToString.Trim) Then
                     Me.hdnbmslno.Value = dt.Rows(0).Item("BMN_SLNO").ToString.Trim
@@ -596,7 +596,7 @@ Partial Class NS_NSBloodTransfusionMonitoring
     End Sub
     <System.Web.Services.WebMethod()> _
     Public Shared Function SaveNSBloodTransfusion(paramData As Dictionary(Of String, String)) As String
-        Dim ImpcObj As New GenFunction
+        Dim objgen As New GenFunction
         Dim IcuVitalsbll As New ICUVitalSignsBLL
         Dim listNsTransfussionMonitoringDto As List(Of NSBloodTransfusionMonitoringDto)
         Dim NsTransfussionMonitoringBll As NSBloodTransfusionMonitoringBLL
@@ -636,7 +636,7 @@ Partial Class NS_NSBloodTransfusionMonitoring
         listNsTransfussionMonitoringDto = New List(Of NSBloodTransfusionMonitoringDto)
         Try
             Dim NsTransfussionMonitoringDto As NSBloodTransfusionMonitoringDto
-            Dim Split As String() = paramData("BSTransfusion").Split(",")
+            Dim SplitBSTransfusion As String() = paramData("BSTransfusion").Split(",")
             Dim SplitFMA As String() = paramData("FMAfter").Split(",")
 
             Dim Splithourly1 As String() = paramData("hourly1").Split(",")
@@ -669,8 +669,8 @@ Partial Class NS_NSBloodTransfusionMonitoring
             NsTransfussionMonitoringDto.BloodGroup = BloodGroup
             NsTransfussionMonitoringDto.BGCODE = paramData("BGCODE")
             NsTransfussionMonitoringDto.BAGBGCODE = paramData("BAGBGCODE")
-            ImpcObj.ConvertToDate(paramData("DateOfCollection").Trim, NsTransfussionMonitoringDto.BAGDATEOFCOLLECTION, "dd/MM/yyyy")
-            ImpcObj.ConvertToDate(paramData("DateofExpiry").Trim, NsTransfussionMonitoringDto.BAGDATEOFEXPIRY, "dd/MM/yyyy")
+            objgen.ConvertToDate(paramData("DateOfCollection").Trim, NsTransfussionMonitoringDto.BAGDATEOFCOLLECTION, "dd/MM/yyyy")
+            objgen.ConvertToDate(paramData("DateofExpiry").Trim, NsTransfussionMonitoringDto.BAGDATEOFEXPIRY, "dd/MM/yyyy")
             NsTransfussionMonitoringDto.PTNO = paramData("PTNo")
             NsTransfussionMonitoringDto.IPNO = paramData("IpNo")
             NsTransfussionMonitoringDto.DOCODE = paramData("DoCode")
@@ -688,11 +688,11 @@ Partial Class NS_NSBloodTransfusionMonitoring
             NsTransfussionMonitoringDto.PAINATTRANSFUSION = pain
             NsTransfussionMonitoringDto.DYSPNOEA = dyspnoea
             NsTransfussionMonitoringDto.OLIGURIAANURIA = oligura
-            NsTransfussionMonitoringDto.TIME = Split(1)
-            NsTransfussionMonitoringDto.PULSE = Split(2)
-            NsTransfussionMonitoringDto.BP = Split(3)
-            NsTransfussionMonitoringDto.TEMP = Split(4)
-            NsTransfussionMonitoringDto.RESP = Split(5)
+            NsTransfussionMonitoringDto.TIME = SplitBSTransfusion(1)
+            NsTransfussionMonitoringDto.PULSE = SplitBSTransfusion(2)
+            NsTransfussionMonitoringDto.BP = SplitBSTransfusion(3)
+            NsTransfussionMonitoringDto.TEMP = SplitBSTransfusion(4)
+            NsTransfussionMonitoringDto.RESP = SplitBSTransfusion(5)
 
             listNsTransfussionMonitoringDto.Add(NsTransfussionMonitoringDto)
 
@@ -754,7 +754,7 @@ Partial Class NS_NSBloodTransfusionMonitoring
                 End If
             End If
         Catch ex As Exception
-            ImpcObj.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message, ex, "", "")
+            objgen.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod().Name & " , Exception: " & ex.Message, ex, "", "")
             Return False
 
         End Try

@@ -8,12 +8,10 @@ Partial Class NS_NSBloodTransfusionMonitoring
 
     Private _genfun As New GenFunction
     Private Sub LoadInPatientInfo(Optional ByVal ReqNo As String = "", Optional ByVal LabCode As String = "", Optional ByVal DocCode As String = "", Optional ByVal DocName As String = "")
-        Dim Age As String
         Dim Gender As String = ""
         Dim BedNumber As String
         Dim RoomType As String
         Dim DoctorName As String
-        Dim DoctorCode As String
 
         Dim PatientBLL As New PatientBLL
         Dim InPatientBLL As New InPatientBLL
@@ -24,7 +22,6 @@ Partial Class NS_NSBloodTransfusionMonitoring
         Dim PatientId As String = Request("Pt_No")
         Dim PatientIpNo As String = Request("IpNo")
         Dim AdmitDate As String = Request("AdmitDate")
-        Dim DoctorCodeu As String = Request("DoCode")
         Try
             If PatientId.Length > 0 Then
                 dtPatientInfo = PatientBLL.GetPatientById(PatientId, "", "", "", "")
@@ -66,8 +63,6 @@ Partial Class NS_NSBloodTransfusionMonitoring
                 End If
             End If
             Dim objgen As New GenFunction
-            Dim admdate As Date = Nothing
-            Dim ImpcEntry = False
             If Request("EntryFrom") <> "CA" Then
                 divLbl_IpNo.InnerText = PatientIpNo
                 If PatientIpNo.Length > 0 Then
@@ -96,7 +91,6 @@ Partial Class NS_NSBloodTransfusionMonitoring
                 Me.divLbl_IpNo.InnerText = ""
             End If
             Dim RequestNo As String = ""
-            Dim LabCodeu As String = ""
             If ReqNo <> "" Then
                 RequestNo = ReqNo
             Else
@@ -605,7 +599,6 @@ Partial Class NS_NSBloodTransfusionMonitoring
         Dim DateofCollection As String
         Dim Dateofexpiry As String
         Dim tobeUsed As String
-        Dim component As String
         Dim chills As String
         Dim fever As String
         Dim hypotension As String
@@ -614,23 +607,9 @@ Partial Class NS_NSBloodTransfusionMonitoring
         Dim pain As String
         Dim dyspnoea As String
         Dim oligura As String
-        Dim Bloodtransfusion As String
         Dim Mode As String
-        Dim FMAfter As String
-        Dim hourly1 As String
-        Dim hourly2 As String
-        Dim hourly3 As String
-        Dim hourly4 As String
         Dim ConsentTranstaken As String
         Dim urticaria As String
-        Dim End1 As String
-        Dim time1 As String
-        Dim pulse1 As String
-        Dim bp1 As String
-        Dim temperature1 As String
-        Dim respiratory1 As String
-        Dim CntVal As Integer = 1
-        Dim ImpcEntry As String
         Dim gen As New GenFunction
         NsTransfussionMonitoringBll = New NSBloodTransfusionMonitoringBLL
         listNsTransfussionMonitoringDto = New List(Of NSBloodTransfusionMonitoringDto)
@@ -784,7 +763,7 @@ Partial Class NS_NSBloodTransfusionMonitoring
         If addScriptTag Then
             Script = "$(document).ready(function() {   " & Script & "});"
         End If
-        ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & CType(Rnd(1500), String), Script, True)
+        ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), Script, True)
     End Sub
     Protected Sub btndummy_Click(sender As Object, e As EventArgs) Handles btndummy.Click
         ClearControls()
